@@ -1,5 +1,3 @@
-Imports System.IO
-
 Public Class FormDBUtilitaTests
 
     Private Const Jet As String = vbNullChar & ChrW(1) & vbNullChar & vbNullChar & "Standard Jet DB" & vbNullChar & "tabelle"
