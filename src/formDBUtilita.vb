@@ -136,8 +136,8 @@ Public Class formDBUtilita
 
             lblEsito.Visible = True
             lblEsito.Text = "Sono stati riscontrati degli errori durante la procedura: " & Environment.NewLine & ex.Message
-            ' Puts the uncompacted temp copy back at the original path.
-            FileCopy(copiaFilePath, originalFilePath)
+            ' Puts the uncompacted temp copy, if one was made, back at the original path.
+            If File.Exists(copiaFilePath) Then FileCopy(copiaFilePath, originalFilePath)
             DisabilitaPulsateOK()
         End Try
     End Sub

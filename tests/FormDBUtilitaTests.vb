@@ -41,10 +41,12 @@ Public Class FormDBUtilitaTests
     End Sub
 
     <Fact>
-    Public Sub OKRifiutaUnDatabaseInUsoOUnFileCheNonEJet()
+    Public Sub OKRifiutaUnDatabaseInUsoESegnalaGliErrori()
         Dim inUso As String = NuovoDatabase(Jet)
         IO.File.WriteAllText(Path.ChangeExtension(inUso, ".ldb"), String.Empty)
         Dim nonJet As String = NuovoDatabase("testo qualsiasi")
+        ' Too long a name for the "_bck" copy: the backup itself fails.
+        Dim nomeLungo As String = NuovoDatabase(Jet, New String("a"c, 249) & ".mdb")
         Using form As New formDBUtilita()
             form.Show()
             Scegli(form, inUso)
@@ -60,6 +62,11 @@ Public Class FormDBUtilitaTests
             Assert.StartsWith("Sono stati riscontrati degli errori", form.lblEsito.Text)
             Assert.Equal("testo qualsiasi", IO.File.ReadAllText(nonJet))
             Assert.False(form.btnCompattaOK.Enabled)
+
+            Scegli(form, nomeLungo)
+            form.btnCompattaOK.PerformClick()
+            Assert.StartsWith("Sono stati riscontrati degli errori", form.lblEsito.Text)
+            Assert.Equal(Jet, IO.File.ReadAllText(nomeLungo))
         End Using
     End Sub
 
@@ -71,8 +78,8 @@ Public Class FormDBUtilitaTests
         Assert.True(form.IsDisposed)
     End Sub
 
-    Private Shared Function NuovoDatabase(contenuto As String) As String
-        Dim file As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName, "Agenda.mdb")
+    Private Shared Function NuovoDatabase(contenuto As String, Optional nome As String = "Agenda.mdb") As String
+        Dim file As String = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName, nome)
         IO.File.WriteAllText(file, contenuto)
         Return file
     End Function
