@@ -75,7 +75,7 @@ Public Class formDBUtilita
         Dim copiaFilePath As String = String.Empty
 
         'Controllo se si trova in uso
-        Dim verificaLock As FileInfo = New FileInfo(originalFilePath.Replace(".mdb", ".ldb"))
+        Dim verificaLock As FileInfo = New FileInfo(Path.ChangeExtension(originalFilePath, ".ldb"))
         ' A .ldb file next to the .mdb means Jet still holds the database open.
         If (verificaLock.Exists) Then
 

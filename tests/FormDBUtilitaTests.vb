@@ -29,15 +29,17 @@ Public Class FormDBUtilitaTests
 
     <Fact>
     Public Sub OKCompattaConCopiaDiSicurezzaEChiude()
-        Dim file As String = NuovoDatabase(Jet)
-        Dim form As New formDBUtilita()
-        form.Show()
-        Scegli(form, file)
-        Rispondi(Nothing)
-        form.btnCompattaOK.PerformClick()
-        Assert.True(form.IsDisposed)
-        Assert.Equal(Jet, IO.File.ReadAllText(file & "_bck"))
-        Assert.Equal(Jet, IO.File.ReadAllText(file))
+        For Each nome As String In {"Agenda.mdb", "AGENDA.MDB"}
+            Dim file As String = NuovoDatabase(Jet, nome)
+            Dim form As New formDBUtilita()
+            form.Show()
+            Scegli(form, file)
+            Rispondi(Nothing)
+            form.btnCompattaOK.PerformClick()
+            Assert.True(form.IsDisposed)
+            Assert.Equal(Jet, IO.File.ReadAllText(file & "_bck"))
+            Assert.Equal(Jet, IO.File.ReadAllText(file))
+        Next
     End Sub
 
     <Fact>
