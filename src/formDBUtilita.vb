@@ -111,17 +111,18 @@ Public Class formDBUtilita
             'Piccolo hack applicativo
             Try
 
-                Dim dbCon As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;Data Source=" & originalFilePath)
-                dbCon.Open()
+                Using dbCon As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;Data Source=" & originalFilePath)
+                    dbCon.Open()
 
-                ' On a second run the column already exists and ADD fails. The empty Catch below
-                ' ignores that failure, so the run still reports success.
-                Dim sqlText As String = "ALTER TABLE AnagraficaUtente ADD COLUMN flagGruppoIVA YESNO"
+                    ' On a second run the column already exists and ADD fails. The empty Catch below
+                    ' ignores that failure, so the run still reports success.
+                    Dim sqlText As String = "ALTER TABLE AnagraficaUtente ADD COLUMN flagGruppoIVA YESNO"
 
-                Dim dbCmd As New OleDbCommand(sqlText, dbCon)
-                dbCmd.ExecuteNonQuery()
+                    Dim dbCmd As New OleDbCommand(sqlText, dbCon)
+                    dbCmd.ExecuteNonQuery()
 
-                dbCon.Close()
+                    dbCon.Close()
+                End Using
 
             Catch ex As Exception
                 'nulla
